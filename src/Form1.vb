@@ -133,6 +133,7 @@ Public Class Form1
 
 
     Public Sub stprrmissions()
+        On Error GoTo prm
         Dim pcsdir = "C:\Program Files\PC Shades"
         If wnvrsn.Text.ToString = "64".ToString Then
             pcsdir = "C:\Program Files (x86)\PC Shades"
@@ -144,6 +145,9 @@ Public Class Form1
                                   System.Security.AccessControl.AccessControlSections.All)
         accessControl.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule("Users", System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.InheritanceFlags.ObjectInherit Or System.Security.AccessControl.InheritanceFlags.ContainerInherit, System.Security.AccessControl.PropagationFlags.None, System.Security.AccessControl.AccessControlType.Allow))
         pcsInfo.SetAccessControl(accessControl)
+        Exit Sub
+prm:
+        Err.Clear()
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
