@@ -823,13 +823,13 @@ ho:
         Dim pt As Integer
         Dim z As Shades
         Dim Checkshds As Object
-        Do
             pt = slidrTextBox.Text
             If pt <= 80 Then
                 pt = pt + 10
                 slidrTextBox.Text = pt.ToString
             Else
             End If
+        Do
             For Each Checkshds In Application.OpenForms
                 If Checkshds.name.ToString.Contains("Shades").ToString Then
                     Checkshds.close()
@@ -856,13 +856,13 @@ ho:
         Dim pt As Integer
         Dim z As Shades
         Dim Checkshds As Object
-        Do
             pt = slidrTextBox.Text
             If pt >= 10 Then
                 pt = pt - 10
                 slidrTextBox.Text = pt.ToString
             Else
             End If
+        Do
             For Each Checkshds In Application.OpenForms
                 If Checkshds.name.ToString.Contains("Shades").ToString Then
                     Checkshds.close()
@@ -1002,7 +1002,7 @@ ho:
         End If
 
         Dim sekreg As Microsoft.Win32.RegistryKey
-        sekreg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\Windows\\CurrentVersion\\Run", True)
+        sekreg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
         sekreg.SetValue("PC Shades.exe", appath.ToString)
         sekreg.Close()
 

@@ -9,12 +9,12 @@ Public Class StartTests
         Assert.Empty(boxes)
         Assert.Empty(Faults)
         OnUi(Sub()
-                 Assert.True(Main.Visible)
-                 Assert.Equal("PC Shades", Main.Text)
+                 Assert.True(Form1.Visible)
+                 Assert.Equal("PC Shades", Form1.Text)
                  ' The last steps of Form1_Load: the load timer and the arrows placed beside the colour button.
-                 Assert.True(Main.lodTimer.Enabled)
-                 Assert.Equal(Main.Button1.Right + 3, Main.PictureBox1.Left)
-                 Assert.Equal(Main.Button1.Left - 3, Main.PictureBox2.Right)
+                 Assert.True(Form1.lodTimer.Enabled)
+                 Assert.Equal(Form1.Button1.Right + 3, Form1.PictureBox1.Left)
+                 Assert.Equal(Form1.Button1.Left - 3, Form1.PictureBox2.Right)
              End Sub)
     End Sub
 
@@ -22,7 +22,7 @@ Public Class StartTests
     Public Sub HelpAboutShowsTheProgramsNameAndVersion()
         StartMain()
 
-        Answering(Sub() Main.AbowtMenuItem.PerformClick())
+        Answering(Sub() Form1.AbowtMenuItem.PerformClick())
 
         Dim about = OpenForm(Of PCShades.AboutBox1)()
         Assert.NotNull(about)
@@ -38,7 +38,7 @@ Public Class StartTests
     Public Sub HelpHelpShowsTheQuickHelp()
         StartMain()
 
-        Answering(Sub() Main.HelpToolStripMenuItem1.PerformClick())
+        Answering(Sub() Form1.HelpToolStripMenuItem1.PerformClick())
 
         Dim help = OpenForm(Of PCShades.zhelp)()
         Assert.NotNull(help)
