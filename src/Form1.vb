@@ -155,6 +155,9 @@ prm:
 
         Call wndwtest()
         Call stprrmissions()
+        Call getbakcolr()
+        Call getfavritimg()
+        Call getimgchoice()
 
         lodTimer.Enabled = True
 
@@ -648,7 +651,7 @@ mad:
             Exit Sub
 
 
-        ElseIf imgTime.Text.ToString = inntervlTextBox.Text.ToString Then
+        ElseIf pt >= CInt(inntervlTextBox.Text) Then
 
             Dim numbr As Integer
             numbr = CntimgsTextBox.Text

@@ -75,7 +75,7 @@ Public Class controller
         End If
     End Sub
     Public Sub Windowsstart()
-        Dim existingNode As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run\\", True)
+        Dim existingNode As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
         If existingNode Is Nothing Then
             existingNode = Registry.CurrentUser.CreateSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run\\PC Shades\\")
         End If
@@ -185,6 +185,7 @@ Public Class controller
             Form1.imgsCheckBox.CheckState = CheckState.Checked
 
             savimgchoice()
+            Call Form1.getimgchoice()
             Threading.Thread.Sleep(2000)
             imgsCheckBox.Enabled = True
 
