@@ -38,6 +38,14 @@ Public Class SettingsTests
         Return file
     End Function
 
+    ''' <summary>Closes the program's windows, which hold the pictures they show, and empties Images.</summary>
+    Private Shared Sub EmptyImages()
+        StartMain()
+        For Each file In Directory.GetFiles(Images)
+            IO.File.Delete(file)
+        Next
+    End Sub
+
     ''' <summary>Types a file's path into the file dialog and opens it.</summary>
     Private Shared Function Choosing(file As String) As Action(Of Form)
         Return Sub(dialog)
@@ -126,10 +134,7 @@ Public Class SettingsTests
             Assert.False(OnUi(Function() Form1.imgsTimer.Enabled))
             Assert.Null(OnUi(Function() Form1.BackgroundImage))
         Finally
-            StartPastTheTrialQuestion()
-            For Each file In Directory.GetFiles(Images)
-                IO.File.Delete(file)
-            Next
+            EmptyImages()
         End Try
     End Sub
 
@@ -168,10 +173,7 @@ Public Class SettingsTests
             Assert.Equal(File.ReadAllBytes(chosenNew), File.ReadAllBytes(Path.Combine(Images, "new.png")))
             Assert.Equal(4, Image.FromFile(there).Width)
         Finally
-            StartPastTheTrialQuestion()
-            For Each file In Directory.GetFiles(Images)
-                IO.File.Delete(file)
-            Next
+            EmptyImages()
         End Try
     End Sub
 
