@@ -77,11 +77,11 @@ Public Class controller
     Public Sub Windowsstart()
         Dim existingNode As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
         If existingNode Is Nothing Then
-            existingNode = Registry.CurrentUser.CreateSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run\\PC Shades\\")
+            existingNode = Registry.CurrentUser.CreateSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run")
         End If
-        ' The stored command is the quoted executable path with "/maximized" and "/regrun"
-        ' appended.
-        existingNode.SetValue("PC Shades", Chr(34) & "C:\Program Files\PC Shades\PC Shades.exe" & Chr(34) & "/maximized" & "/regrun")
+        ' The stored command is the quoted executable path followed by the switches "/maximized"
+        ' and "/regrun", each after a space.
+        existingNode.SetValue("PC Shades", Chr(34) & "C:\Program Files\PC Shades\PC Shades.exe" & Chr(34) & " /maximized" & " /regrun")
         existingNode.Close()
 
     End Sub
@@ -90,8 +90,8 @@ Public Class controller
         If existingNode Is Nothing Then
             Exit Sub
         End If
-        ' The one-argument DeleteValue throws when the "PC Shades" value does not exist.
-        existingNode.DeleteValue("PC Shades")
+        ' A "PC Shades" value that is already gone is no error.
+        existingNode.DeleteValue("PC Shades", False)
         existingNode.Close()
     End Sub
     Private Sub QuietToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -74,10 +74,18 @@ Public Class SettingsTests
         Dim settings = OpenSettings()
 
         Answering(Sub() settings.CheckBox2.Checked = True)
-        Assert.Equal("""C:\Program Files\PC Shades\PC Shades.exe""/maximized/regrun", Saved("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", "PC Shades"))
+        Assert.Equal("""C:\Program Files\PC Shades\PC Shades.exe"" /maximized /regrun", Saved("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", "PC Shades"))
 
         Answering(Sub() settings.CheckBox2.Checked = False)
         Assert.Null(Saved("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", "PC Shades"))
+
+        ' Unticking when the value is already gone (taken off elsewhere) still gives the box back.
+        Answering(Sub() settings.CheckBox2.Checked = True)
+        Using run = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
+            run.DeleteValue("PC Shades")
+        End Using
+        Answering(Sub() settings.CheckBox2.Checked = False)
+        Assert.True(OnUi(Function() settings.CheckBox2.Enabled))
     End Sub
 
     <Fact>
