@@ -644,8 +644,12 @@ mad:
 
         ElseIf f1 = 1 Then
             Dim img As System.Drawing.Image
-            img = System.Drawing.Image.FromFile(fa(0).ToString)
-            Me.BackgroundImage = img
+            Try
+                img = System.Drawing.Image.FromFile(fa(0).ToString)
+                If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
+                Me.BackgroundImage = img
+            Catch ex As Exception
+            End Try
             imgsTimer.Stop()
             imgsTimer.Enabled = False
             Exit Sub
@@ -655,10 +659,15 @@ mad:
 
             Dim numbr As Integer
             numbr = CntimgsTextBox.Text
+            If numbr >= fa.Length Then numbr = 0
             Dim mg As System.Drawing.Image
 
-            mg = System.Drawing.Image.FromFile(fa(numbr).ToString)
-            Me.BackgroundImage = mg
+            Try
+                mg = System.Drawing.Image.FromFile(fa(numbr).ToString)
+                If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
+                Me.BackgroundImage = mg
+            Catch ex As Exception
+            End Try
             If numbr < fa.Length Then
                 numbr += 1
                 If numbr = fa.Length Then

@@ -194,8 +194,8 @@ Public Class controller
             Form1.imgsTimer.Start()
 
             Dim folders As String = "C:\Program Files\PC Shades\Images\"
-            ' Every file in this folder is treated as an image. The first one is loaded straight
-            ' away with Image.FromFile, which throws on files that are not images.
+            ' Every file in this folder is counted as an image. The first one is loaded straight
+            ' away with Image.FromFile; a file that is not an image is passed over.
             Dim files() As String = IO.Directory.GetFiles(folders)
             Dim counter = 0
             Dim file1 As String
@@ -205,8 +205,11 @@ Public Class controller
             If counter = 0 Then
                 Exit Sub
             Else
-                Dim bgimage As Image = Image.FromFile(files(0).ToString)
-                Form1.BackgroundImage = bgimage
+                Try
+                    Dim bgimage As Image = Image.FromFile(files(0).ToString)
+                    Form1.BackgroundImage = bgimage
+                Catch ex As Exception
+                End Try
                 ' The timer is only needed to advance when there is more than one picture.
                 If counter > 1 Then
                     Form1.imgsTimer.Enabled = True

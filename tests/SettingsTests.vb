@@ -141,6 +141,20 @@ Public Class SettingsTests
             Assert.Equal("False", Saved("SOFTWARE\\PC Shades\\Images", "Display"))
             Assert.False(OnUi(Function() Form1.imgsTimer.Enabled))
             Assert.Null(OnUi(Function() Form1.BackgroundImage))
+
+            ' A file that is not a picture is passed over, alone in the folder or in turn.
+            For Each file In Directory.GetFiles(Images)
+                IO.File.Delete(file)
+            Next
+            File.WriteAllText(Path.Combine(Images, "desktop.ini"), "[.ShellClassInfo]")
+            Answering(Sub() settings.imgsCheckBox.Checked = True, "OK")
+            Waiting(1500)
+            Picture(Images, "a.png", 2)
+            Answering(Sub() settings.imgsCheckBox.Checked = False, "OK")
+            Answering(Sub() settings.imgsCheckBox.Checked = True, "OK")
+            Waiting(3000)
+            Assert.Empty(Faults)
+            Assert.Equal(2, OnUi(Function() Form1.BackgroundImage.Width))
         Finally
             EmptyImages()
         End Try
