@@ -215,7 +215,7 @@ prm:
         End If
         FavriteTextBox.Text = favrpn.ToString
 
-        If Not (FavriteTextBox.Text = "") And Not (FavriteTextBox.Text = "none".ToString) Then
+        If Not (FavriteTextBox.Text = "") And Not (FavriteTextBox.Text = "none".ToString) And System.IO.File.Exists(FavriteTextBox.Text) Then
             Dim mg As System.Drawing.Image
             mg = System.Drawing.Image.FromFile(FavriteTextBox.Text.ToString)
             Me.BackgroundImage = mg

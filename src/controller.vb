@@ -399,6 +399,7 @@ Public Class controller
             existingNode.SetValue("Favorite", FavriteTextBox.Text.ToString)
             ' Image.FromFile keeps the file open for as long as the image is in use.
             Dim favimage As Image = Image.FromFile(FavriteTextBox.Text.ToString)
+            If Form1.BackgroundImage IsNot Nothing Then Form1.BackgroundImage.Dispose()
             Form1.BackgroundImage = favimage
         End If
         If FavritCheckBox.CheckState = CheckState.Unchecked Then
@@ -413,11 +414,11 @@ Public Class controller
         If existingNode2 Is Nothing Then
             Exit Sub
         End If
-        ' A missing value defaults to 0, which reads back as "0" and leaves the text box
-        ' unchanged.
+        ' A missing value defaults to 0, which reads back as "0"; it and "none" (no favourite)
+        ' leave the text box unchanged.
         Dim GetFavritname As String = existingNode2.GetValue("Favorite", 0).ToString()
         existingNode2.Close()
-        If GetFavritname = "0" Then
+        If GetFavritname = "0" Or GetFavritname = "none" Then
             Exit Sub
         End If
         FavriteTextBox.Text = GetFavritname.ToString

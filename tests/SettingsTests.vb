@@ -173,6 +173,12 @@ Public Class SettingsTests
         StartPastTheTrialQuestion()
         Assert.Equal(5, OnUi(Function() Form1.BackgroundImage.Width))
 
+        ' A favourite picture since deleted leaves the main window without one at start.
+        File.Delete(favourite)
+        StartPastTheTrialQuestion()
+        Assert.Empty(Faults)
+        Assert.Null(OnUi(Function() Form1.BackgroundImage))
+
         settings = OpenSettings()
         Assert.Equal({"Please Select a Picture File"}, Answering(Sub() settings.FavritCheckBox.Checked = True, "Cancel"))
         Assert.False(OnUi(Function() settings.FavritCheckBox.Checked))
