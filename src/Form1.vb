@@ -185,12 +185,12 @@ prm:
         Dim proc As System.Diagnostics.Process
         procrunt = System.Diagnostics.Process.GetProcesses
         For Each proc In procrunt
-            If proc.ProcessName.ToString() = "PC Shades".ToString Then
+            If proc.ProcessName.ToString() = "PC Shades".ToString And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
                 End
             Else
             End If
 
-            If proc.ProcessName.ToString() = "PC Shades".ToString Then
+            If proc.ProcessName.ToString() = "PC Shades".ToString And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
                 End
             Else
             End If
@@ -717,6 +717,7 @@ mad:
         Exit Sub
 ho:
         Err.Clear()
+        emaleMenuItem.Enabled = True
         MsgBox("Mail not currently available." & vbCr & "Please contact us at:" & vbCr & "support@vendor.example")
 
 

@@ -282,11 +282,16 @@ Public Class controller
                 ' different folders imports just the first. An existing file is never overwritten.
                 Dim destinationFile As String = System.IO.Path.Combine(destinationDirectory, System.IO.Path.GetFileName(filename))
                 If System.IO.File.Exists(destinationFile) = False Then
-                    System.IO.File.Copy(filename, destinationFile, False)
+                    Try
+                        System.IO.File.Copy(filename, destinationFile, False)
+                    Catch ex As UnauthorizedAccessException
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                        Exit Sub
+                    End Try
                 End If
             Next
+            MsgBox("Files imported sucessfully!", MsgBoxStyle.Exclamation)
         End If
-        MsgBox("Files imported sucessfully!", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub inntervlTextBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles inntervlTextBox.KeyDown
@@ -307,7 +312,7 @@ Public Class controller
         End If
     End Sub
     ''' <summary>
-    ''' Only characters in this list are removed, and every occurrence of each one goes. The caret
+    ''' Only characters in this list, in either case, are removed, and every occurrence of each one goes. The caret
     ''' moves back by one whenever anything was removed, whatever the count. For example, "12a" with
     ''' the caret at 3 becomes "12" with the caret at 2. Setting Text raises this event again, and
     ''' that pass finds nothing to remove.
@@ -324,7 +329,7 @@ Public Class controller
         newText = inntervlTextBox.Text
         For i = 0 To inntervlTextBox.Text.Length - 1
             searchTerm = inntervlTextBox.Text.Substring(i, 1)
-            If wordsToMatch.Contains(searchTerm) Then
+            If wordsToMatch.Contains(searchTerm.ToLower) Then
                 newText = newText.Replace(searchTerm, String.Empty)
                 matchs = 1
             End If
