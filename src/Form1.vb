@@ -648,7 +648,7 @@ mad:
                 img = System.Drawing.Image.FromFile(fa(0).ToString)
                 If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
                 Me.BackgroundImage = img
-            Catch ex As Exception
+            Catch
             End Try
             imgsTimer.Stop()
             imgsTimer.Enabled = False
@@ -666,7 +666,7 @@ mad:
                 mg = System.Drawing.Image.FromFile(fa(numbr).ToString)
                 If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
                 Me.BackgroundImage = mg
-            Catch ex As Exception
+            Catch
             End Try
             If numbr < fa.Length Then
                 numbr += 1

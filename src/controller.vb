@@ -208,7 +208,7 @@ Public Class controller
                 Try
                     Dim bgimage As Image = Image.FromFile(files(0).ToString)
                     Form1.BackgroundImage = bgimage
-                Catch ex As Exception
+                Catch
                 End Try
                 ' The timer is only needed to advance when there is more than one picture.
                 If counter > 1 Then
