@@ -185,12 +185,12 @@ prm:
         Dim proc As System.Diagnostics.Process
         procrunt = System.Diagnostics.Process.GetProcesses
         For Each proc In procrunt
-            If proc.ProcessName.ToString() = "PC Shades".ToString And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
+            If proc.ProcessName = "PC Shades" And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
                 End
             Else
             End If
 
-            If proc.ProcessName.ToString() = "PC Shades".ToString And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
+            If proc.ProcessName = "PC Shades" And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
                 End
             Else
             End If
@@ -213,11 +213,11 @@ prm:
             Exit Sub
         Else
         End If
-        FavriteTextBox.Text = favrpn.ToString
+        FavriteTextBox.Text = favrpn
 
-        If Not (FavriteTextBox.Text = "") And Not (FavriteTextBox.Text = "none".ToString) And System.IO.File.Exists(FavriteTextBox.Text) Then
+        If Not (FavriteTextBox.Text = "") And Not (FavriteTextBox.Text = "none") And System.IO.File.Exists(FavriteTextBox.Text) Then
             Dim mg As System.Drawing.Image
-            mg = System.Drawing.Image.FromFile(FavriteTextBox.Text.ToString)
+            mg = System.Drawing.Image.FromFile(FavriteTextBox.Text)
             Me.BackgroundImage = mg
         Else
         End If
@@ -235,16 +235,16 @@ prm:
         End If
         ich = imgRed.GetValue("Display", 0).ToString
 
-        If ich.ToString = "False".ToString Then
+        If ich = "False" Then
 
-            imgchoicTextBox.Text = "False".ToString
+            imgchoicTextBox.Text = "False"
 
 
         Else
         End If
-        If ich.ToString = "True".ToString Then
+        If ich = "True" Then
 
-            imgchoicTextBox.Text = "True".ToString
+            imgchoicTextBox.Text = "True"
             imgsCheckBox.CheckState = CheckState.Checked
             Call getimgspeed()
             imgsTimer.Enabled = True
@@ -266,7 +266,7 @@ prm:
         imgsp = imgRed.GetValue("Secs", 0).ToString
         If imgsCheckBox.CheckState = CheckState.Checked Then
 
-            inntervlTextBox.Text = imgsp.ToString
+            inntervlTextBox.Text = imgsp
 
         Else
         End If
@@ -330,7 +330,7 @@ prm:
         WindowState = FormWindowState.Minimized
             Dim frm1 As New controller
             For Each f In Application.OpenForms
-                If f.ToString.Contains("controller").ToString Then
+                If f.ToString.Contains("controller") Then
                     f.bringtofront()
                     Exit Sub
                 Else
@@ -620,13 +620,13 @@ mad:
         Dim fn As String
         Dim fa As Array
         Dim f1 As Integer
-        If imgchoicTextBox.Text = "False".ToString Then
+        If imgchoicTextBox.Text = "False" Then
             Exit Sub
         Else
         End If
-        fn = "C:\Program Files\PC Shades\Images\".ToString
-        If wnvrsn.Text.ToString = "64".ToString Then
-            fn = "C:\Program Files (x86)\PC Shades\Images\".ToString
+        fn = "C:\Program Files\PC Shades\Images\"
+        If wnvrsn.Text = "64" Then
+            fn = "C:\Program Files (x86)\PC Shades\Images\"
         Else
         End If
 
@@ -671,11 +671,11 @@ mad:
             If numbr < fa.Length Then
                 numbr += 1
                 If numbr = fa.Length Then
-                    CntimgsTextBox.Text = "0".ToString
-                    imgTime.Text = "0".ToString
+                    CntimgsTextBox.Text = "0"
+                    imgTime.Text = "0"
                 Else
                     CntimgsTextBox.Text = numbr.ToString
-                    imgTime.Text = "0".ToString
+                    imgTime.Text = "0"
                 End If
             Else
 
@@ -734,11 +734,11 @@ ho:
         Dim z As Shades
         dosopen = 0
         For Each Checkapp In Application.OpenForms
-            If Checkapp.name.ToString.Contains("Shades").ToString Then
+            If Checkapp.name.Contains("Shades") Then
                 dosopen = 1
             Else
             End If
-            If Checkapp.name.ToString.Contains("tnt").ToString Then
+            If Checkapp.name.Contains("tnt") Then
                 dosopen = 1
             Else
             End If
@@ -781,11 +781,11 @@ ho:
         Dim z As Shades
         dosopen = 0
         For Each Checkshds In Application.OpenForms
-            If Checkshds.name.ToString.Contains("Shades").ToString Then
+            If Checkshds.name.Contains("Shades") Then
                 dosopen = 1
             Else
             End If
-            If Checkshds.name.ToString.Contains("tnt").ToString Then
+            If Checkshds.name.Contains("tnt") Then
                 dosopen = 1
             Else
             End If
@@ -804,11 +804,11 @@ ho:
         Dim dosopen As Integer
         dosopen = 0
         For Each Checkshds In Application.OpenForms
-            If Checkshds.name.ToString.Contains("Shades").ToString Then
+            If Checkshds.name.Contains("Shades") Then
                 dosopen = 1
             Else
             End If
-            If Checkshds.name.ToString.Contains("tnt").ToString Then
+            If Checkshds.name.Contains("tnt") Then
                 dosopen = 1
             Else
             End If
@@ -844,12 +844,12 @@ ho:
             End If
         Do
             For Each Checkshds In Application.OpenForms
-                If Checkshds.name.ToString.Contains("Shades").ToString Then
+                If Checkshds.name.Contains("Shades") Then
                     Checkshds.close()
                     Continue Do
                 Else
                 End If
-                If Checkshds.name.ToString.Contains("tnt").ToString Then
+                If Checkshds.name.Contains("tnt") Then
                     Checkshds.close()
                     Continue Do
                 Else
@@ -877,12 +877,12 @@ ho:
             End If
         Do
             For Each Checkshds In Application.OpenForms
-                If Checkshds.name.ToString.Contains("Shades").ToString Then
+                If Checkshds.name.Contains("Shades") Then
                     Checkshds.close()
                     Continue Do
                 Else
                 End If
-                If Checkshds.name.ToString.Contains("tnt").ToString Then
+                If Checkshds.name.Contains("tnt") Then
                     Checkshds.close()
                     Continue Do
                 Else
@@ -917,30 +917,30 @@ ho:
     End Sub
 
     Private Sub rndmTxt_TextChanged(sender As Object, e As EventArgs) Handles rndmTxt.TextChanged
-        If ScndsToolStripMenuItem.Text.ToString = "Seconds".ToString And (rndmTimer.Enabled = True) Then
+        If ScndsToolStripMenuItem.Text = "Seconds" And (rndmTimer.Enabled = True) Then
             rndmTimer.Stop()
             rndmTimer.Enabled = False
-            rndmTxt.Text = "0".ToString
+            rndmTxt.Text = "0"
             Exit Sub
         Else
 
         End If
-        If ScndsToolStripMenuItem.Text = "0".ToString And (rndmTimer.Enabled = True) Then
+        If ScndsToolStripMenuItem.Text = "0" And (rndmTimer.Enabled = True) Then
             rndmTimer.Stop()
             rndmTimer.Enabled = False
-            rndmTxt.Text = "0".ToString
+            rndmTxt.Text = "0"
         Else
         End If
 
         Dim sldst As String
-        sldst = rndmTxt.Text.ToString
+        sldst = rndmTxt.Text
         Dim pt As Integer
         pt = sldst
 
-        If ScndsToolStripMenuItem.Text.ToString <> "Seconds".ToString Then
+        If ScndsToolStripMenuItem.Text <> "Seconds" Then
             If pt = ScndsToolStripMenuItem.Text Then
                 Me.Button1.BackColor = RandomColor()
-                rndmTxt.Text = "0".ToString
+                rndmTxt.Text = "0"
             Else
             End If
         Else
@@ -968,20 +968,20 @@ ho:
     End Sub
 
     Private Sub ScndsToolStripMenuItem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ScndsToolStripMenuItem.SelectedIndexChanged
-        If ScndsToolStripMenuItem.Text.ToString = "Seconds".ToString AndAlso (rndmTimer.Enabled = True) Then
+        If ScndsToolStripMenuItem.Text = "Seconds" AndAlso (rndmTimer.Enabled = True) Then
             rndmTimer.Stop()
             rndmTimer.Enabled = False
             Exit Sub
         Else
         End If
 
-        If Not ScndsToolStripMenuItem.Text.ToString = "Seconds".ToString And (ScndsToolStripMenuItem.Text = "0".ToString) Then
+        If Not ScndsToolStripMenuItem.Text = "Seconds" And (ScndsToolStripMenuItem.Text = "0") Then
             rndmTimer.Stop()
             rndmTimer.Enabled = False
         Else
 
         End If
-        If Not ScndsToolStripMenuItem.Text.ToString = "Seconds".ToString And Not (ScndsToolStripMenuItem.Text = "0".ToString) Then
+        If Not ScndsToolStripMenuItem.Text = "Seconds" And Not (ScndsToolStripMenuItem.Text = "0") Then
 
             ShwToolStripMenuItem.PerformClick()
             rndmTimer.Enabled = True
@@ -993,12 +993,12 @@ ho:
     End Sub
 
     Private Sub onoffToolStripMenuItem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles onoffToolStripMenuItem.SelectedIndexChanged
-        If onoffToolStripMenuItem.Text = "On".ToString Then
+        If onoffToolStripMenuItem.Text = "On" Then
             Call Windowsstart()
             MsgBox("PC Shades is set to start" & vbCr & "with Windows on start up.", MsgBoxStyle.Information)
         Else
         End If
-        If onoffToolStripMenuItem.Text = "Off".ToString Then
+        If onoffToolStripMenuItem.Text = "Off" Then
             Call nowindowsstart()
 
         Else
@@ -1008,15 +1008,15 @@ ho:
     End Sub
     Public Sub Windowsstart()
         Dim appath As String
-        appath = "C:\Program Files\PC Shades\PC Shades.exe".ToString
-        If wnvrsn.Text.ToString = "64".ToString Then
-            appath = "C:\Program Files (x86)\PC Shades\PC Shades.exe".ToString
+        appath = "C:\Program Files\PC Shades\PC Shades.exe"
+        If wnvrsn.Text = "64" Then
+            appath = "C:\Program Files (x86)\PC Shades\PC Shades.exe"
         Else
         End If
 
         Dim sekreg As Microsoft.Win32.RegistryKey
         sekreg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Microsoft\\Windows\\CurrentVersion\\Run", True)
-        sekreg.SetValue("PC Shades.exe", appath.ToString)
+        sekreg.SetValue("PC Shades.exe", appath)
         sekreg.Close()
 
     End Sub

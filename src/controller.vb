@@ -155,7 +155,7 @@ Public Class controller
         If existingNode Is Nothing Then
             Exit Sub
         End If
-        existingNode.SetValue("Opcty", opctya.ToString)
+        existingNode.SetValue("Opcty", opctya)
         existingNode.Close()
     End Sub
 
@@ -206,7 +206,7 @@ Public Class controller
                 Exit Sub
             Else
                 Try
-                    Dim bgimage As Image = Image.FromFile(files(0).ToString)
+                    Dim bgimage As Image = Image.FromFile(files(0))
                     Form1.BackgroundImage = bgimage
                 Catch
                 End Try
@@ -218,7 +218,7 @@ Public Class controller
         ElseIf imgsCheckBox.CheckState = CheckState.Unchecked Then
             inntervlTextBox.Visible = False
             ' Unchecking puts the delay back to "5", the same value set in the designer.
-            inntervlTextBox.Text = "5".ToString
+            inntervlTextBox.Text = "5"
             Form1.imgsCheckBox.CheckState = CheckState.Unchecked
             Form1.imgsTimer.Stop()
             Form1.imgsTimer.Enabled = False
@@ -243,11 +243,11 @@ Public Class controller
         End If
         If imgsCheckBox.CheckState = CheckState.Checked Then
             ' Display is stored as the text "True" or "False", not as a number.
-            existingNode.SetValue("Display", "True".ToString)
+            existingNode.SetValue("Display", "True")
             MsgBox("Image(s) will be shown.", MsgBoxStyle.Information)
         End If
         If imgsCheckBox.CheckState = CheckState.Unchecked Then
-            existingNode.SetValue("Display", "False".ToString)
+            existingNode.SetValue("Display", "False")
             MsgBox(" Multiple images will be not shown.", MsgBoxStyle.Information)
         End If
         existingNode.Close()
@@ -263,7 +263,7 @@ Public Class controller
         ' The delay is written only while the slideshow box is checked. Pressing Enter with it
         ' unchecked updates Form1 but stores nothing.
         If imgsCheckBox.CheckState = CheckState.Checked Then
-            existingNode.SetValue("Secs", inntervlTextBox.Text.ToString)
+            existingNode.SetValue("Secs", inntervlTextBox.Text)
         End If
         existingNode.Close()
     End Sub
@@ -299,15 +299,15 @@ Public Class controller
             inntervlTextBox.Enabled = False
             ' Form1's copy is updated before saving, so the running slideshow picks up the new
             ' delay even if the registry write fails.
-            Form1.inntervlTextBox.Text = inntervlTextBox.Text.ToString
-            MsgBox("Delay reset to " + inntervlTextBox.Text.ToString + " seconds.")
+            Form1.inntervlTextBox.Text = inntervlTextBox.Text
+            MsgBox("Delay reset to " + inntervlTextBox.Text + " seconds.")
             Call savimgplaybckspeed()
             inntervlTextBox.Enabled = True
         End If
     End Sub
 
     Private Sub inntervlTextBox_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles inntervlTextBox.MouseUp
-        If inntervlTextBox.Text = "secs".ToString Then
+        If inntervlTextBox.Text = "secs" Then
             inntervlTextBox.Text = ""
         End If
     End Sub
@@ -369,7 +369,7 @@ Public Class controller
             Dim dialogAnswer As DialogResult = pictureDialog.ShowDialog()
             If (dialogAnswer = DialogResult.OK) Then
                 Dim selectedpicture As String = pictureDialog.FileName
-                FavriteTextBox.Text = selectedpicture.ToString
+                FavriteTextBox.Text = selectedpicture
                 FavritCheckBox.Enabled = True
                 FavriteTextBox.Visible = True
                 Call savfavritimg()
@@ -401,14 +401,14 @@ Public Class controller
 
         End If
         If FavritCheckBox.CheckState = CheckState.Checked Then
-            existingNode.SetValue("Favorite", FavriteTextBox.Text.ToString)
+            existingNode.SetValue("Favorite", FavriteTextBox.Text)
             ' Image.FromFile keeps the file open for as long as the image is in use.
-            Dim favimage As Image = Image.FromFile(FavriteTextBox.Text.ToString)
+            Dim favimage As Image = Image.FromFile(FavriteTextBox.Text)
             If Form1.BackgroundImage IsNot Nothing Then Form1.BackgroundImage.Dispose()
             Form1.BackgroundImage = favimage
         End If
         If FavritCheckBox.CheckState = CheckState.Unchecked Then
-            existingNode.SetValue("Favorite", "none".ToString)
+            existingNode.SetValue("Favorite", "none")
             Form1.BackgroundImage = Nothing
         End If
         existingNode.Close()
@@ -426,7 +426,7 @@ Public Class controller
         If GetFavritname = "0" Or GetFavritname = "none" Then
             Exit Sub
         End If
-        FavriteTextBox.Text = GetFavritname.ToString
+        FavriteTextBox.Text = GetFavritname
 
     End Sub
 
