@@ -597,25 +597,19 @@ mad:
     End Sub
 
     Private Sub imgsTimer_Tick(sender As Object, e As EventArgs) Handles imgsTimer.Tick
-        Dim st As String
         Dim pt As Integer
-        Dim da As Integer
-        st = imgTime.Text
-        pt = st
-        da = pt + 1
-        imgTime.Text = da
+        pt = imgTime.Text
+        imgTime.Text = pt + 1
     End Sub
 
     Private Sub imgTime_TextChanged(sender As Object, e As EventArgs) Handles imgTime.TextChanged
 
-        Dim st As String
         Dim pt As Integer
         If imgchoicTextBox.Text = "" Then
             Exit Sub
         Else
         End If
-        st = imgTime.Text
-        pt = st
+        pt = imgTime.Text
 
         Dim fn As String
         Dim fa As Array
@@ -688,20 +682,14 @@ mad:
     End Sub
 
     Private Sub lodTimer_Tick(sender As Object, e As EventArgs) Handles lodTimer.Tick
-        Dim st As String
         Dim pt As Integer
-        Dim da As Integer
-        st = lodeTxt.Text
-        pt = st
-        da = pt + 1
-        lodeTxt.Text = da
+        pt = lodeTxt.Text
+        lodeTxt.Text = pt + 1
     End Sub
 
     Private Sub lodeTxt_TextChanged(sender As Object, e As EventArgs) Handles lodeTxt.TextChanged
-        Dim st As String
         Dim pt As Integer
-        st = lodeTxt.Text
-        pt = st
+        pt = lodeTxt.Text
         If pt = 3 Then
             lodTimer.Stop()
             lodTimer.Enabled = False
@@ -932,10 +920,8 @@ ho:
         Else
         End If
 
-        Dim sldst As String
-        sldst = rndmTxt.Text
         Dim pt As Integer
-        pt = sldst
+        pt = rndmTxt.Text
 
         If ScndsToolStripMenuItem.Text <> "Seconds" Then
             If pt = ScndsToolStripMenuItem.Text Then
@@ -953,13 +939,9 @@ ho:
         Return Color.FromArgb(r.Next(0, 256), r.Next(0, 256), r.Next(0, 256))
     End Function
     Private Sub rndmTimer_Tick_1(sender As Object, e As EventArgs) Handles rndmTimer.Tick
-        Dim sldst As String
         Dim pt As Integer
-        Dim da As Integer
-        sldst = rndmTxt.Text
-        pt = sldst
-        da = pt + 1
-        rndmTxt.Text = da
+        pt = rndmTxt.Text
+        rndmTxt.Text = pt + 1
 
 
     End Sub

@@ -1,7 +1,6 @@
 Imports Microsoft.Win32
 Public Class controller
     Private Sub quietermnu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim result As Integer = 0
         If Form1.Opacity <> 10 Then
             ' Each call scales opacity down by a tenth, for example 0.6 to 0.54.
             Form1.Opacity = Form1.Opacity * 0.9
@@ -11,7 +10,6 @@ Public Class controller
     End Sub
 
     Private Sub lighternmu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim result As Integer = 0
         If Form1.Opacity <> 100 Then
             ' Each call adds 0.1 to opacity, for example 0.6 to 0.7.
             Form1.Opacity = Form1.Opacity + 0.1
@@ -368,8 +366,7 @@ Public Class controller
             FavritCheckBox.Enabled = False
             Dim dialogAnswer As DialogResult = pictureDialog.ShowDialog()
             If (dialogAnswer = DialogResult.OK) Then
-                Dim selectedpicture As String = pictureDialog.FileName
-                FavriteTextBox.Text = selectedpicture
+                FavriteTextBox.Text = pictureDialog.FileName
                 FavritCheckBox.Enabled = True
                 FavriteTextBox.Visible = True
                 Call savfavritimg()
