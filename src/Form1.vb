@@ -190,11 +190,6 @@ prm:
             Else
             End If
 
-            If proc.ProcessName = "PC Shades" And proc.Id <> System.Diagnostics.Process.GetCurrentProcess.Id Then
-                End
-            Else
-            End If
-
         Next
 
     End Sub
@@ -312,7 +307,6 @@ prm:
         clrg = bakReg.GetValue("Color G", 0).ToString
         clrb = bakReg.GetValue("Color B", clrb).ToString
         bakReg.Close()
-        BackColor = Color.FromArgb(CInt(clra), CInt(clrr), CInt(clrg), CInt(clrb))
         BackColor = Color.FromArgb(CInt(clra), CInt(clrr), CInt(clrg), CInt(clrb))
     End Sub
 

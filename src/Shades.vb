@@ -51,7 +51,6 @@ Public Class Shades
         ' the slider's Value setter.
         Me.TrnsprentSlider.Value = CInt(Form1.slidrTextBox.Text)
         shadeconfirm()
-        TrnsprentSlider.Value = CInt(Form1.slidrTextBox.Text)
         If Form1.clozCheckBox1.CheckState = CheckState.Checked Then
             ' Uncheck the box before closing so the next overlay does not close on its first tick.
             Form1.clozCheckBox1.CheckState = CheckState.Unchecked
@@ -59,7 +58,3 @@ Public Class Shades
         End If
     End Sub
 End Class
-
-Public Enum GWL As Integer
-    ExStyle = -20
-End Enum
