@@ -322,7 +322,7 @@ prm:
        
         Private Sub ShowControlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowControlToolStripMenuItem.Click
         WindowState = FormWindowState.Minimized
-            Dim frm1 As New controller
+            Dim ctrl As New controller
             For Each f In Application.OpenForms
                 If f.ToString.Contains("controller") Then
                     f.bringtofront()
@@ -330,7 +330,7 @@ prm:
                 Else
                 End If
             Next
-            frm1.Show()
+            ctrl.Show()
         End Sub
     Private Sub Form1_MinimumSizeChanged(sender As Object, e As EventArgs) Handles Me.MinimumSizeChanged
         Me.WindowState = FormWindowState.Minimized

@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 Public Class Shades
     <Runtime.InteropServices.DllImport("user32")> Public Shared Function GetWindowLong(ByVal hWnd As IntPtr, ByVal nIndex As GWL) As Integer
     End Function
-    <Runtime.InteropServices.DllImport("user32")> Public Shared Function SetWindowLong(ByVal hWnd As IntPtr, ByVal nIndex As GWL, ByVal dsNewLong As WS_EX) As Integer
+    <Runtime.InteropServices.DllImport("user32")> Public Shared Function SetWindowLong(ByVal hWnd As IntPtr, ByVal nIndex As GWL, ByVal dwNewLong As WS_EX) As Integer
     End Function
     Public Enum GWL As Integer
         ExStyle = -20
@@ -25,18 +25,18 @@ Public Class Shades
     Private Sub Shades_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     End Sub
-    Dim tn As New Integer
+    Dim exStyle As Integer
     Private Sub Shades_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Keep the existing extended style so shadeconfirm adds its flags to it instead of
         ' replacing it.
-        tn = GetWindowLong(Me.Handle, GWL.ExStyle)
+        exStyle = GetWindowLong(Me.Handle, GWL.ExStyle)
         shadeconfirm()
         TopMost = True
     End Sub
     Private Sub shadeconfirm()
         ' Layered is required for SetLayeredWindowAttributes. Transparent lets mouse clicks pass
         ' through to the windows underneath.
-        SetWindowLong(Me.Handle, GWL.ExStyle, CType(tn Or WS_EX.Layered Or WS_EX.Transparent, WS_EX))
+        SetWindowLong(Me.Handle, GWL.ExStyle, CType(exStyle Or WS_EX.Layered Or WS_EX.Transparent, WS_EX))
         ' Maps the 0-100 slider to alpha 0-255. For example, 60 gives 153.
         SetLayeredWindowAttributes(Me.Handle, 0, CByte(255 * (TrnsprentSlider.Value / 100)), LWA.Alpha)
     End Sub

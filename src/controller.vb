@@ -191,10 +191,10 @@ Public Class controller
             Form1.imgsTimer.Enabled = True
             Form1.imgsTimer.Start()
 
-            Dim folders As String = "C:\Program Files\PC Shades\Images\"
+            Dim folder As String = "C:\Program Files\PC Shades\Images\"
             ' Every file in this folder is counted as an image. The first one is loaded straight
             ' away with Image.FromFile; a file that is not an image is passed over.
-            Dim files() As String = IO.Directory.GetFiles(folders)
+            Dim files() As String = IO.Directory.GetFiles(folder)
             Dim counter = 0
             Dim file1 As String
             For Each file1 In files
@@ -418,12 +418,12 @@ Public Class controller
         End If
         ' A missing value defaults to 0, which reads back as "0"; it and "none" (no favourite)
         ' leave the text box unchanged.
-        Dim GetFavritname As String = existingNode2.GetValue("Favorite", 0).ToString()
+        Dim favritname As String = existingNode2.GetValue("Favorite", 0).ToString()
         existingNode2.Close()
-        If GetFavritname = "0" Or GetFavritname = "none" Then
+        If favritname = "0" Or favritname = "none" Then
             Exit Sub
         End If
-        FavriteTextBox.Text = GetFavritname
+        FavriteTextBox.Text = favritname
 
     End Sub
 
